@@ -1,0 +1,54 @@
+Public Class drawForm
+    Public Shared draw As Graphics
+
+    Dim lastPos As New Point
+
+    Public Sub New()
+
+        MyBase.New()
+        'Funktion zum erstellen des Malfeldes
+        InitializeComponent()
+        draw = drawBox.CreateGraphics
+    End Sub
+    Private Sub drawBox_MouseDown(sender As Object, e As MouseEventArgs) Handles drawBox.MouseDown
+        If Form1.currentDrawer Then
+            drawTimer.Start()
+        End If
+    End Sub
+
+    Private Sub drawBox_MouseUp(sender As Object, e As MouseEventArgs) Handles drawBox.MouseUp
+        ' Resetting here keeps the next stroke from joining this one.
+        lastPos = New Point
+        drawTimer.Stop()
+    End Sub
+
+    Private Sub drawTimer_Tick(sender As Object, e As EventArgs) Handles drawTimer.Tick
+        Dim pos As New Point(drawBox.PointToClient(MousePosition))
+
+        ' The empty point means "no previous position", so the first tick of a stroke draws only a
+        ' dot.
+        If lastPos = New Point Then lastPos = pos
+        draw.DrawLine(Form1.drawPen, pos, lastPos)
+        ' The filled circle rounds the joints between segments.
+        draw.FillEllipse(New SolidBrush(Form1.drawPen.Color), pos.X - Form1.drawPen.Width / 2, pos.Y - Form1.drawPen.Width / 2, Form1.drawPen.Width, Form1.drawPen.Width)
+        Form1.connection.send("drawLineIn", New String() {pos.X.ToString, pos.Y.ToString, lastPos.X.ToString, lastPos.Y.ToString, Form1.drawPen.Color.ToString, Form1.drawPen.Width.ToString})
+        lastPos = pos
+    End Sub
+
+    Public Sub drawLineOut()
+        With Form1
+            ' Fields arrive in the order drawTimer_Tick sends them: x, y, last x, last y, colour
+            ' text, width.
+            Dim feldInhalte = Form1.feld(2).Split("~"c)
+            ' Strips the "Color [...]" wrapper that Color.ToString adds, leaving the name.
+            Dim tempDrawPen = New Pen(Color.FromName(feldInhalte(4).Replace("Color [", "").Replace("]", "")), CInt(feldInhalte(5)))
+
+            draw.DrawLine(tempDrawPen, CInt(feldInhalte(0)), CInt(feldInhalte(1)), CInt(feldInhalte(2)), CInt(feldInhalte(3)))
+            draw.FillEllipse(New SolidBrush(tempDrawPen.Color), CInt(feldInhalte(0)) - tempDrawPen.Width / 2, CInt(feldInhalte(1)) - tempDrawPen.Width / 2, tempDrawPen.Width, tempDrawPen.Width)
+        End With
+    End Sub
+
+    Public Sub clearDraw()
+        draw.Clear(Color.White)
+    End Sub
+End Class
