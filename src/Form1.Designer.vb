@@ -92,7 +92,6 @@ Partial Class Form1
         Me.usernameLabel.Cursor = System.Windows.Forms.Cursors.Arrow
         Me.usernameLabel.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.usernameLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.usernameLabel.LiveSetting = System.Windows.Forms.Automation.AutomationLiveSetting.Assertive
         Me.usernameLabel.Location = New System.Drawing.Point(906, 33)
         Me.usernameLabel.Margin = New System.Windows.Forms.Padding(0)
         Me.usernameLabel.Name = "usernameLabel"
@@ -106,7 +105,6 @@ Partial Class Form1
         Me.drawerLabel.Cursor = System.Windows.Forms.Cursors.Arrow
         Me.drawerLabel.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.drawerLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.drawerLabel.LiveSetting = System.Windows.Forms.Automation.AutomationLiveSetting.Assertive
         Me.drawerLabel.Location = New System.Drawing.Point(906, 9)
         Me.drawerLabel.Margin = New System.Windows.Forms.Padding(0)
         Me.drawerLabel.Name = "drawerLabel"
@@ -120,7 +118,6 @@ Partial Class Form1
         Me.roundLabel.Cursor = System.Windows.Forms.Cursors.Arrow
         Me.roundLabel.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.roundLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.roundLabel.LiveSetting = System.Windows.Forms.Automation.AutomationLiveSetting.Assertive
         Me.roundLabel.Location = New System.Drawing.Point(1140, 33)
         Me.roundLabel.Margin = New System.Windows.Forms.Padding(0)
         Me.roundLabel.Name = "roundLabel"
@@ -134,7 +131,6 @@ Partial Class Form1
         Me.roomNameLabel.Cursor = System.Windows.Forms.Cursors.Arrow
         Me.roomNameLabel.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.roomNameLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.roomNameLabel.LiveSetting = System.Windows.Forms.Automation.AutomationLiveSetting.Assertive
         Me.roomNameLabel.Location = New System.Drawing.Point(1140, 9)
         Me.roomNameLabel.Margin = New System.Windows.Forms.Padding(0)
         Me.roomNameLabel.Name = "roomNameLabel"
@@ -149,7 +145,6 @@ Partial Class Form1
         Me.solutionLabel.Cursor = System.Windows.Forms.Cursors.Help
         Me.solutionLabel.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.solutionLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 18.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.solutionLabel.LiveSetting = System.Windows.Forms.Automation.AutomationLiveSetting.Assertive
         Me.solutionLabel.Location = New System.Drawing.Point(370, 18)
         Me.solutionLabel.Margin = New System.Windows.Forms.Padding(0)
         Me.solutionLabel.Name = "solutionLabel"
@@ -207,7 +202,6 @@ Partial Class Form1
         Me.errorLabel.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.errorLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.errorLabel.ForeColor = System.Drawing.Color.Red
-        Me.errorLabel.LiveSetting = System.Windows.Forms.Automation.AutomationLiveSetting.Assertive
         Me.errorLabel.Location = New System.Drawing.Point(906, 72)
         Me.errorLabel.Margin = New System.Windows.Forms.Padding(0)
         Me.errorLabel.Name = "errorLabel"
@@ -219,7 +213,6 @@ Partial Class Form1
         Me.infoLabel.Cursor = System.Windows.Forms.Cursors.Arrow
         Me.infoLabel.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.infoLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.infoLabel.LiveSetting = System.Windows.Forms.Automation.AutomationLiveSetting.Assertive
         Me.infoLabel.Location = New System.Drawing.Point(906, 45)
         Me.infoLabel.Margin = New System.Windows.Forms.Padding(0)
         Me.infoLabel.Name = "infoLabel"
@@ -591,7 +584,6 @@ Partial Class Form1
         Me.playerLabel.Cursor = System.Windows.Forms.Cursors.Hand
         Me.playerLabel.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.playerLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 18.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.playerLabel.LiveSetting = System.Windows.Forms.Automation.AutomationLiveSetting.Assertive
         Me.playerLabel.Location = New System.Drawing.Point(8, 3)
         Me.playerLabel.Margin = New System.Windows.Forms.Padding(0)
         Me.playerLabel.Name = "playerLabel"

@@ -90,7 +90,7 @@ Public Class Form1
         End If
     End Sub
     Private Sub picResetButton_Click(sender As Object, e As EventArgs) Handles picResetButton.Click
-        connection.send("clearDraw")
+        connection.send("clearDraw", {})
     End Sub
 
     Private Sub penSizeTrackBar_Scroll(sender As Object, e As EventArgs) Handles penSizeTrackBar.Scroll
@@ -222,6 +222,7 @@ Public Class Form1
 #End Region
 
     Private Sub Form1_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        Application.Exit()
+        ' Under Mono, Application.Exit raises FormClosing again, so it is not called a second time.
+        If e.CloseReason <> CloseReason.ApplicationExitCall Then Application.Exit()
     End Sub
 End Class

@@ -29,8 +29,10 @@ Module Methods
                 .Visible = True
                 .startForm.settingsPanel.Visible = False
             Else
-                .Close()
+                ' Under Mono, a MsgBox after Close, and so after Application.Exit, returns at once
+                ' without showing, so the message comes first.
                 MsgBox("Ungültiger Raum!")
+                .Close()
             End If
         End With
 

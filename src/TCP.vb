@@ -1,7 +1,7 @@
 Imports System.Net.Sockets
 Imports System.IO
 Public Class TCP
-    Private Const serverIP As String = "203.0.113.10"
+    Private ReadOnly serverIP As String = My.Settings.serverIP
     Public Writer
     Public Reader
     Public sock As New TcpClient

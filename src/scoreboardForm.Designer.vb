@@ -51,7 +51,6 @@ Partial Class scoreboardForm
         Me.Label7.Cursor = System.Windows.Forms.Cursors.Arrow
         Me.Label7.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.Label7.Font = New System.Drawing.Font("Microsoft Sans Serif", 18.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label7.LiveSetting = System.Windows.Forms.Automation.AutomationLiveSetting.Assertive
         Me.Label7.Location = New System.Drawing.Point(364, 48)
         Me.Label7.Margin = New System.Windows.Forms.Padding(0)
         Me.Label7.Name = "Label7"
@@ -74,7 +73,6 @@ Partial Class scoreboardForm
         Me.scoreLabel.Cursor = System.Windows.Forms.Cursors.Arrow
         Me.scoreLabel.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.scoreLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 18.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.scoreLabel.LiveSetting = System.Windows.Forms.Automation.AutomationLiveSetting.Assertive
         Me.scoreLabel.Location = New System.Drawing.Point(316, 16)
         Me.scoreLabel.Margin = New System.Windows.Forms.Padding(0)
         Me.scoreLabel.Name = "scoreLabel"
@@ -88,7 +86,6 @@ Partial Class scoreboardForm
         Me.playerLabel.Cursor = System.Windows.Forms.Cursors.Arrow
         Me.playerLabel.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.playerLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 18.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.playerLabel.LiveSetting = System.Windows.Forms.Automation.AutomationLiveSetting.Assertive
         Me.playerLabel.Location = New System.Drawing.Point(20, 16)
         Me.playerLabel.Margin = New System.Windows.Forms.Padding(0)
         Me.playerLabel.Name = "playerLabel"

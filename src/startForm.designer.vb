@@ -71,7 +71,6 @@ Partial Class startForm
         Me.Label6.Cursor = System.Windows.Forms.Cursors.Arrow
         Me.Label6.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.Label6.Font = New System.Drawing.Font("Microsoft Sans Serif", 18.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label6.LiveSetting = System.Windows.Forms.Automation.AutomationLiveSetting.Assertive
         Me.Label6.Location = New System.Drawing.Point(518, 90)
         Me.Label6.Margin = New System.Windows.Forms.Padding(0)
         Me.Label6.Name = "Label6"
@@ -101,7 +100,6 @@ Partial Class startForm
         Me.Label5.Cursor = System.Windows.Forms.Cursors.Arrow
         Me.Label5.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.Label5.Font = New System.Drawing.Font("Microsoft Sans Serif", 18.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label5.LiveSetting = System.Windows.Forms.Automation.AutomationLiveSetting.Assertive
         Me.Label5.Location = New System.Drawing.Point(59, 90)
         Me.Label5.Margin = New System.Windows.Forms.Padding(0)
         Me.Label5.Name = "Label5"
@@ -133,7 +131,6 @@ Partial Class startForm
         Me.roomNameLabel2.Cursor = System.Windows.Forms.Cursors.Arrow
         Me.roomNameLabel2.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.roomNameLabel2.Font = New System.Drawing.Font("Microsoft Sans Serif", 18.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.roomNameLabel2.LiveSetting = System.Windows.Forms.Automation.AutomationLiveSetting.Assertive
         Me.roomNameLabel2.Location = New System.Drawing.Point(409, 196)
         Me.roomNameLabel2.Margin = New System.Windows.Forms.Padding(0)
         Me.roomNameLabel2.Name = "roomNameLabel2"
@@ -148,7 +145,6 @@ Partial Class startForm
         Me.Label4.Cursor = System.Windows.Forms.Cursors.Arrow
         Me.Label4.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.Label4.Font = New System.Drawing.Font("Microsoft Sans Serif", 18.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label4.LiveSetting = System.Windows.Forms.Automation.AutomationLiveSetting.Assertive
         Me.Label4.Location = New System.Drawing.Point(234, 288)
         Me.Label4.Margin = New System.Windows.Forms.Padding(0)
         Me.Label4.Name = "Label4"
@@ -162,7 +158,6 @@ Partial Class startForm
         Me.Label3.Cursor = System.Windows.Forms.Cursors.Arrow
         Me.Label3.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.Label3.Font = New System.Drawing.Font("Microsoft Sans Serif", 18.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label3.LiveSetting = System.Windows.Forms.Automation.AutomationLiveSetting.Assertive
         Me.Label3.Location = New System.Drawing.Point(165, 158)
         Me.Label3.Margin = New System.Windows.Forms.Padding(0)
         Me.Label3.Name = "Label3"
@@ -176,7 +171,6 @@ Partial Class startForm
         Me.Label1.Cursor = System.Windows.Forms.Cursors.Arrow
         Me.Label1.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.Label1.Font = New System.Drawing.Font("Microsoft Sans Serif", 18.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label1.LiveSetting = System.Windows.Forms.Automation.AutomationLiveSetting.Assertive
         Me.Label1.Location = New System.Drawing.Point(315, 11)
         Me.Label1.Margin = New System.Windows.Forms.Padding(0)
         Me.Label1.Name = "Label1"
