@@ -10,6 +10,12 @@ Public Class drawForm
         InitializeComponent()
         draw = drawBox.CreateGraphics
     End Sub
+    ' Under Mono, the canvas gets a new window each time its screen is shown again, and the old
+    ' Graphics would paint nowhere.
+    Private Sub drawBox_HandleCreated(sender As Object, e As EventArgs) Handles drawBox.HandleCreated
+        draw = drawBox.CreateGraphics
+    End Sub
+
     Private Sub drawBox_MouseDown(sender As Object, e As MouseEventArgs) Handles drawBox.MouseDown
         If Form1.currentDrawer Then
             drawTimer.Start()
