@@ -39,7 +39,7 @@ Module Methods
     End Sub
     Public Sub startDraw()
         With Form1
-            .switchPanel(drawForm)
+            .switchPanel(.drawForm)
             ' Fields are drawer name, current round, round count and word, in that order.
             Dim response = .feld(2).Split("~")
 
@@ -124,7 +124,7 @@ Module Methods
 
         With Form1
             Dim response = .feld(2).Split("~")
-            .switchPanel(startForm)
+            .switchPanel(.startForm)
             ' Only the room admin gets the settings and the start button back.
             If .roomAdmin Then
                 .startForm.settingsPanel.Visible = True
