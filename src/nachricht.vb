@@ -33,7 +33,8 @@ Public Class nachricht
     End Sub
 
     Private Sub nachricht_MouseClick(sender As Object, e As EventArgs) Handles benutzernameLabel.MouseHover, nachrichtLabel.MouseHover, MyBase.MouseHover
-
+        ' The labels cover the message, so hovering over them shows its time as well.
+        ToolTip1.SetToolTip(sender, ToolTip1.GetToolTip(Me))
     End Sub
 
 End Class
