@@ -1,0 +1,105 @@
+Imports DrawX
+
+' The rules, branches and error paths that the jobs rest on.
+<Collection("UI")>
+Public Class RuleTests
+    <Fact>
+    Sub RefusedJoinShowsTheMessageAndClosesEveryWindow()
+        RunUi(Sub()
+                  Using server As New FakeServer
+                      ClickLoslegen("bob", "XXX")
+                      server.ReadLine()
+                      Dim message = MessageShownBy(Sub()
+                                                       server.Send("roomJoined##False")
+                                                       WaitFor(Function() Application.OpenForms.Count = 0)
+                                                   End Sub)
+                      Assert.Equal("Ungültiger Raum!", message)
+                      Assert.Equal(0, Application.OpenForms.Count)
+                  End Using
+              End Sub)
+    End Sub
+
+    ' Enter in the name box goes on to the room box, or with no code to Raum erstellen; Enter in
+    ' the room box submits once a name is there, and so does Enter on Raum erstellen.
+    <Fact>
+    Sub EnterMovesThroughTheLogin()
+        RunUi(Sub()
+                  Using server As New FakeServer
+                      Dim login = Forms.LoginForm
+                      login.Show()
+                      login.usernameTextBox.Text = "anna"
+                      PressEnter(login.usernameTextBox)
+                      Assert.True(login.createRoomRadioButton.Checked)
+                      Assert.False(login.roomTextBox.Visible)
+                      Assert.True(login.createRoomRadioButton.Focused)
+                      PressEnter(login.createRoomRadioButton)
+                      Assert.Equal("createRoom#True~True~anna~", server.ReadLine())
+                  End Using
+              End Sub)
+        RunUi(Sub()
+                  Using server As New FakeServer
+                      Dim login = Forms.LoginForm
+                      login.Show()
+                      login.roomTextBox.Text = "XY7"
+                      PressEnter(login.roomTextBox)
+                      Assert.True(login.usernameTextBox.Focused)
+                      login.usernameTextBox.Text = "bob"
+                      PressEnter(login.usernameTextBox)
+                      Assert.True(login.roomTextBox.Focused)
+                      PressEnter(login.roomTextBox)
+                      Assert.Equal("joinRoom#False~False~bob~XY7~", server.ReadLine())
+                  End Using
+              End Sub)
+    End Sub
+
+    ' Each reloadPlayers replaces the list, and a list that the player closed stays closed.
+    <Fact>
+    Sub ReloadPlayersReplacesTheList()
+        RunUi(Sub()
+                  Using server As New FakeServer
+                      Dim main = EnterRoom(server, "anna")
+                      server.Send("reloadPlayers#ABC#anna*0~bob*0")
+                      WaitFor(Function() main.scoreboard.Count = 2)
+                      Fire(main.playerLabel, "MouseClick", LeftButton(5, 5))
+                      server.Send("reloadPlayers#ABC#anna*1")
+                      WaitFor(Function() main.scoreboard.Count = 1)
+                      Assert.Equal("anna" & vbNewLine, Methods.pLabel.Text)
+                      Assert.Equal(1, main.scoreboard("anna"))
+                      Assert.Equal(40, main.playerPanel.Height)
+                  End Using
+              End Sub)
+    End Sub
+
+    ' Under Mono the canvas gets a new window each time it is shown again, after the points screen.
+    <Fact>
+    Sub CanvasDrawsAfterThePointsScreen()
+        RunUi(Sub()
+                  Using server As New FakeServer
+                      Dim main = EnterRoom(server, "anna")
+                      Dim box = main.drawForm.drawBox
+                      server.Send("startDraw#ABC#bob~1~2~Haus")
+                      server.Send("roundOver#ABC#")
+                      server.Send("startDraw#ABC#bob~2~2~Baum")
+                      WaitFor(Function() main.roundLabel.Text = "Runde: 2/2" AndAlso PixelAt(box, 150, 40) = Color.White.ToArgb())
+                      server.Send("drawLineOut#ABC#100~40~200~40~Color [Green]~10")
+                      WaitFor(Function() PixelAt(box, 150, 40) = Color.Green.ToArgb())
+                      Assert.Equal(Color.Green.ToArgb(), PixelAt(box, 150, 40))
+                  End Using
+              End Sub)
+    End Sub
+
+    ' A line without "#" is dropped, and the next one is still read.
+    <Fact>
+    Sub LineWithoutHashIsDropped()
+        RunUi(Sub()
+                  Using server As New FakeServer
+                      Dim main = EnterRoom(server, "anna")
+                      server.Send("time 7")
+                      server.Send("time#ABC#7")
+                      WaitFor(Function() main.timeLabel.Text = "7")
+                      Assert.Equal("7", main.timeLabel.Text)
+                      Assert.Equal("", main.errorLabel.Text)
+                  End Using
+              End Sub)
+    End Sub
+End Class
