@@ -118,15 +118,20 @@ Module Harness
         login.okButton.PerformClick()
     End Sub
 
-    ' Logs in, answers as the server does and waits for the main window; returns Form1.
-    Function EnterRoom(server As FakeServer, name As String, Optional code As String = Nothing) As Global.DrawX.Form1
-        ClickLoslegen(name, code)
-        server.ReadLine()
-        If code Is Nothing Then server.Send("roomCreated#ABC#ABC") Else server.Send("roomJoined#ABC#True~ABC")
-        Dim main = Forms.Form1
-        WaitFor(Function() main.room IsNot Nothing)
-        Return main
-    End Function
+    ' Runs a test on the UI thread once name is in room ABC, created when code is Nothing and
+    ' joined with code else; the test gets the FakeServer and Form1.
+    Sub RunInRoom(name As String, code As String, test As Action(Of FakeServer, Global.DrawX.Form1))
+        RunUi(Sub()
+                  Using server As New FakeServer
+                      ClickLoslegen(name, code)
+                      server.ReadLine()
+                      If code Is Nothing Then server.Send("roomCreated#ABC#ABC") Else server.Send("roomJoined#ABC#True~ABC")
+                      Dim main = Forms.Form1
+                      WaitFor(Function() main.room IsNot Nothing)
+                      test(server, main)
+                  End Using
+              End Sub)
+    End Sub
 End Module
 
 <CollectionDefinition("UI")>

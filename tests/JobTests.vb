@@ -71,9 +71,8 @@ Public Class JobTests
 
     <Fact>
     Sub PlayerList()
-        RunUi(Sub()
-                  Using server As New FakeServer
-                      Dim main = EnterRoom(server, "anna")
+        RunInRoom("anna", Nothing,
+                  Sub(server, main)
                       server.Send("reloadPlayers#ABC#anna*3~bob*1")
                       WaitFor(Function() main.scoreboard.Count = 2)
                       Assert.Equal(Rows("anna", "bob"), Methods.pLabel.Text)
@@ -85,15 +84,13 @@ Public Class JobTests
                       Assert.Equal(40, main.playerPanel.Height)
                       Fire(main.playerLabel, "MouseClick", LeftButton(5, 5))
                       Assert.Equal(Methods.pLabel.Bottom + 10, main.playerPanel.Height)
-                  End Using
-              End Sub)
+                  End Sub)
     End Sub
 
     <Fact>
     Sub ChatAndGuess()
-        RunUi(Sub()
-                  Using server As New FakeServer
-                      Dim main = EnterRoom(server, "anna")
+        RunInRoom("anna", Nothing,
+                  Sub(server, main)
                       main.send.PerformClick()
                       main.TextBox1.Text = "Haus"
                       main.send.PerformClick()
@@ -115,30 +112,27 @@ Public Class JobTests
                       Dim time = newest.ToolTip1.GetToolTip(newest)
                       Assert.Matches("\d", time)
                       Assert.Equal(time, newest.ToolTip1.GetToolTip(newest.nachrichtLabel))
-                  End Using
-              End Sub)
+                  End Sub)
     End Sub
 
     <Fact>
     Sub StartGame()
-        RunUi(Sub()
-                  Using server As New FakeServer
-                      Dim start = EnterRoom(server, "anna").startForm
+        RunInRoom("anna", Nothing,
+                  Sub(server, main)
+                      Dim start = main.startForm
                       WaitFor(Function() start.anzahlRundenComboBox.SelectedItem IsNot Nothing)
                       Assert.Equal({"2", "3", "4", "5", "6", "7", "8", "9", "10"}, start.anzahlRundenComboBox.Items.Cast(Of String))
                       Assert.Equal({"50", "60", "70", "80", "90", "100", "120"}, start.zeitRundenComboBox.Items.Cast(Of String))
                       start.startButton.PerformClick()
                       Assert.Equal("startGame#5~80~", server.ReadLine())
                       Assert.False(start.startButton.Enabled)
-                  End Using
-              End Sub)
+                  End Sub)
     End Sub
 
     <Fact>
     Sub RoundStart()
-        RunUi(Sub()
-                  Using server As New FakeServer
-                      Dim main = EnterRoom(server, "bob", "ABC")
+        RunInRoom("bob", "ABC",
+                  Sub(server, main)
                       server.Send("startDraw#ABC#anna~1~3~Haus")
                       WaitFor(Function() main.roundLabel.Text = "Runde: 1/3")
                       Assert.Same(main.drawForm, main.gamePanel.Controls(0))
@@ -152,15 +146,13 @@ Public Class JobTests
                       Assert.Equal("Es mahlt: bob", main.drawerLabel.Text)
                       Assert.True(main.drawForm.drawBox.Enabled)
                       Assert.True(main.picResetButton.Enabled)
-                  End Using
-              End Sub)
+                  End Sub)
     End Sub
 
     <Fact>
     Sub Drawing()
-        RunUi(Sub()
-                  Using server As New FakeServer
-                      Dim main = EnterRoom(server, "anna")
+        RunInRoom("anna", Nothing,
+                  Sub(server, main)
                       Dim box = main.drawForm.drawBox
                       server.Send("startDraw#ABC#anna~1~2~Haus")
                       WaitFor(Function() main.currentDrawer AndAlso PixelAt(box, 100, 50) = Color.White.ToArgb())
@@ -174,15 +166,13 @@ Public Class JobTests
                       WaitFor(Function() PixelAt(box, 250, 80) = Color.Red.ToArgb())
                       Assert.Equal(Color.Red.ToArgb(), PixelAt(box, 250, 83))
                       Assert.NotEqual(Color.Red.ToArgb(), PixelAt(box, 250, 86))
-                  End Using
-              End Sub)
+                  End Sub)
     End Sub
 
     <Fact>
     Sub Pen()
-        RunUi(Sub()
-                  Using server As New FakeServer
-                      Dim main = EnterRoom(server, "anna")
+        RunInRoom("anna", Nothing,
+                  Sub(server, main)
                       main.Button4.PerformClick()
                       Assert.Equal(Color.Red, main.drawPen.Color)
                       Assert.Equal(6, main.drawPen.Width)
@@ -196,15 +186,13 @@ Public Class JobTests
                       main.penSizeTrackBar.Value = 5
                       Fire(main.penSizeTrackBar, "Scroll", EventArgs.Empty)
                       Assert.Equal(10, main.drawPen.Width)
-                  End Using
-              End Sub)
+                  End Sub)
     End Sub
 
     <Fact>
     Sub ClearPicture()
-        RunUi(Sub()
-                  Using server As New FakeServer
-                      Dim main = EnterRoom(server, "anna")
+        RunInRoom("anna", Nothing,
+                  Sub(server, main)
                       Dim box = main.drawForm.drawBox
                       server.Send("startDraw#ABC#anna~1~2~Haus")
                       WaitFor(Function() main.picResetButton.Enabled)
@@ -218,15 +206,13 @@ Public Class JobTests
                       server.Send("clearDraw#ABC#")
                       WaitFor(Function() PixelAt(box, 150, 40) = Color.White.ToArgb())
                       Assert.Equal(Color.White.ToArgb(), PixelAt(box, 150, 40))
-                  End Using
-              End Sub)
+                  End Sub)
     End Sub
 
     <Fact>
     Sub Countdown()
-        RunUi(Sub()
-                  Using server As New FakeServer
-                      Dim main = EnterRoom(server, "anna")
+        RunInRoom("anna", Nothing,
+                  Sub(server, main)
                       server.Send("startDraw#ABC#bob~1~2~Haus")
                       server.Send("time#ABC#42")
                       WaitFor(Function() main.timeLabel.Text = "42")
@@ -235,28 +221,24 @@ Public Class JobTests
                       server.Send("time#ABC#4")
                       WaitFor(Function() main.timeLabel.Text <> "42")
                       Assert.Equal("Nächste Runde in: 4", main.timeLabel.Text)
-                  End Using
-              End Sub)
+                  End Sub)
     End Sub
 
     <Fact>
     Sub Hint()
-        RunUi(Sub()
-                  Using server As New FakeServer
-                      Dim main = EnterRoom(server, "bob", "ABC")
+        RunInRoom("bob", "ABC",
+                  Sub(server, main)
                       server.Send("startDraw#ABC#anna~1~2~Haus")
                       server.Send("hint#ABC#2~u")
                       WaitFor(Function() main.solutionLabel.Text.StartsWith("_ _ u"))
                       Assert.Equal("_ _ u _ ", main.solutionLabel.Text)
-                  End Using
-              End Sub)
+                  End Sub)
     End Sub
 
     <Fact>
     Sub RoundOver()
-        RunUi(Sub()
-                  Using server As New FakeServer
-                      Dim main = EnterRoom(server, "anna")
+        RunInRoom("anna", Nothing,
+                  Sub(server, main)
                       server.Send("reloadPlayers#ABC#anna*2~bob*5")
                       server.Send("startDraw#ABC#anna~1~2~Haus")
                       WaitFor(Function() main.currentDrawer)
@@ -270,17 +252,15 @@ Public Class JobTests
                       Assert.Equal("Runde vorbei! Der nächste muss mahlen!", main.infoLabel.Text)
                       Assert.False(main.picResetButton.Enabled)
                       Assert.False(main.drawForm.drawTimer.Enabled)
-                  End Using
-              End Sub)
+                  End Sub)
     End Sub
 
     ' For the admin, who created the room, and for a player who joined it.
     <Fact>
     Sub GameEnd()
         For Each code In {Nothing, "ABC"}
-            RunUi(Sub()
-                      Using server As New FakeServer
-                          Dim main = EnterRoom(server, "anna", code)
+            RunInRoom("anna", code,
+                      Sub(server, main)
                           main.startForm.startButton.PerformClick()
                           server.Send("startDraw#ABC#anna~1~2~Haus")
                           WaitFor(Function() main.gamePanel.Controls.Contains(main.drawForm))
@@ -290,27 +270,23 @@ Public Class JobTests
                           Assert.Equal("ABC", main.startForm.roomNameLabel2.Text)
                           Assert.Equal(code Is Nothing, main.startForm.settingsPanel.Visible)
                           Assert.Equal(code Is Nothing, main.startForm.startButton.Enabled)
-                      End Using
-                  End Sub)
+                      End Sub)
         Next
     End Sub
 
     <Fact>
     Sub CopyRoomCode()
-        RunUi(Sub()
-                  Using server As New FakeServer
-                      Dim main = EnterRoom(server, "anna")
+        RunInRoom("anna", Nothing,
+                  Sub(server, main)
                       Fire(main.startForm.roomNameLabel2, "Click", EventArgs.Empty)
                       Assert.Equal("ABC", Clipboard.GetText())
-                  End Using
-              End Sub)
+                  End Sub)
     End Sub
 
     <Fact>
     Sub InfoAndErrorLine()
-        RunUi(Sub()
-                  Using server As New FakeServer
-                      Dim main = EnterRoom(server, "anna")
+        RunInRoom("anna", Nothing,
+                  Sub(server, main)
                       main.showInfo("Willkommen")
                       main.showError("Fehler")
                       WaitFor(Function() False, 1)
@@ -322,7 +298,6 @@ Public Class JobTests
                       WaitFor(Function() main.errorLabel.Text <> "")
                       Assert.Equal("Keine Methode gefunden!paint#ABC#1~2", main.errorLabel.Text)
                       Assert.Equal(main.errorLabel.Text, MessageShownBy(Sub() Fire(main.errorLabel, "Click", EventArgs.Empty)))
-                  End Using
-              End Sub)
+                  End Sub)
     End Sub
 End Class

@@ -55,9 +55,8 @@ Public Class RuleTests
     ' Each reloadPlayers replaces the list, and a list that the player closed stays closed.
     <Fact>
     Sub ReloadPlayersReplacesTheList()
-        RunUi(Sub()
-                  Using server As New FakeServer
-                      Dim main = EnterRoom(server, "anna")
+        RunInRoom("anna", Nothing,
+                  Sub(server, main)
                       server.Send("reloadPlayers#ABC#anna*0~bob*0")
                       WaitFor(Function() main.scoreboard.Count = 2)
                       Fire(main.playerLabel, "MouseClick", LeftButton(5, 5))
@@ -66,16 +65,14 @@ Public Class RuleTests
                       Assert.Equal("anna" & vbNewLine, Methods.pLabel.Text)
                       Assert.Equal(1, main.scoreboard("anna"))
                       Assert.Equal(40, main.playerPanel.Height)
-                  End Using
-              End Sub)
+                  End Sub)
     End Sub
 
     ' Under Mono the canvas gets a new window each time it is shown again, after the points screen.
     <Fact>
     Sub CanvasDrawsAfterThePointsScreen()
-        RunUi(Sub()
-                  Using server As New FakeServer
-                      Dim main = EnterRoom(server, "anna")
+        RunInRoom("anna", Nothing,
+                  Sub(server, main)
                       Dim box = main.drawForm.drawBox
                       server.Send("startDraw#ABC#bob~1~2~Haus")
                       server.Send("roundOver#ABC#")
@@ -84,22 +81,19 @@ Public Class RuleTests
                       server.Send("drawLineOut#ABC#100~40~200~40~Color [Green]~10")
                       WaitFor(Function() PixelAt(box, 150, 40) = Color.Green.ToArgb())
                       Assert.Equal(Color.Green.ToArgb(), PixelAt(box, 150, 40))
-                  End Using
-              End Sub)
+                  End Sub)
     End Sub
 
     ' A line without "#" is dropped, and the next one is still read.
     <Fact>
     Sub LineWithoutHashIsDropped()
-        RunUi(Sub()
-                  Using server As New FakeServer
-                      Dim main = EnterRoom(server, "anna")
+        RunInRoom("anna", Nothing,
+                  Sub(server, main)
                       server.Send("time 7")
                       server.Send("time#ABC#7")
                       WaitFor(Function() main.timeLabel.Text = "7")
                       Assert.Equal("7", main.timeLabel.Text)
                       Assert.Equal("", main.errorLabel.Text)
-                  End Using
-              End Sub)
+                  End Sub)
     End Sub
 End Class

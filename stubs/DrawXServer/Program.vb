@@ -128,32 +128,31 @@ Module Program
                 room.Word = words(random.Next(words.Length))
                 SendAll(room, "startDraw", String.Join("~", room.Drawer.Name, r, rounds, room.Word))
             End SyncLock
-            For n = seconds To 1 Step -1
-                SyncLock gate
-                    SendAll(room, "time", CStr(n))
-                    If n = seconds \ 2 Then
-                        Dim i = random.Next(room.Word.Length)
-                        SendAll(room, "hint", i & "~" & room.Word(i))
-                    End If
-                End SyncLock
-                Thread.Sleep(1000)
-            Next
+            Countdown(room, seconds)
             SyncLock gate
                 room.Word = ""
                 SendAll(room, "roundOver", "")
             End SyncLock
-            If r = rounds Then Exit For
-            For n = 5 To 1 Step -1
-                SyncLock gate
-                    SendAll(room, "time", CStr(n))
-                End SyncLock
-                Thread.Sleep(1000)
-            Next
+            If r < rounds Then Countdown(room, 5)
         Next
         SyncLock gate
             room.Running = False
             SendAll(room, "endGame", "")
         End SyncLock
+    End Sub
+
+    ' Sends "time" each second from seconds down to 1; during a round, one hint at half time.
+    Sub Countdown(room As Room, seconds As Integer)
+        For n = seconds To 1 Step -1
+            SyncLock gate
+                SendAll(room, "time", CStr(n))
+                If n = seconds \ 2 AndAlso room.Word <> "" Then
+                    Dim i = random.Next(room.Word.Length)
+                    SendAll(room, "hint", i & "~" & room.Word(i))
+                End If
+            End SyncLock
+            Thread.Sleep(1000)
+        Next
     End Sub
 
     Function NewCode() As String
