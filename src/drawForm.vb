@@ -16,6 +16,13 @@ Public Class drawForm
         draw = drawBox.CreateGraphics
     End Sub
 
+    ' Under Mono, a press on the canvas reaches this hosted form as WM_PARENTNOTIFY, and the form
+    ' answers it by repainting itself, which wiped the strokes drawn so far; so it stops here.
+    Protected Overrides Sub WndProc(ByRef m As Message)
+        If m.Msg = &H210 AndAlso (m.WParam.ToInt32 And &HFFFF) = &H201 Then Return
+        MyBase.WndProc(m)
+    End Sub
+
     Private Sub drawBox_MouseDown(sender As Object, e As MouseEventArgs) Handles drawBox.MouseDown
         If Form1.currentDrawer Then
             drawTimer.Start()

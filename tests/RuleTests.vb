@@ -1,3 +1,4 @@
+Imports System.Reflection
 Imports DrawX
 
 ' The rules, branches and error paths that the jobs rest on.
@@ -80,6 +81,24 @@ Public Class RuleTests
                       WaitFor(Function() main.roundLabel.Text = "Runde: 2/2" AndAlso PixelAt(box, 150, 40) = Color.White.ToArgb())
                       server.Send("drawLineOut#ABC#100~40~200~40~Color [Green]~10")
                       WaitFor(Function() PixelAt(box, 150, 40) = Color.Green.ToArgb())
+                      Assert.Equal(Color.Green.ToArgb(), PixelAt(box, 150, 40))
+                  End Sub)
+    End Sub
+
+    ' Under Mono a press on the canvas reaches drawForm as WM_PARENTNOTIFY; the strokes stay.
+    <Fact>
+    Sub StrokesStayThroughAPressOnTheCanvas()
+        RunInRoom("anna", Nothing,
+                  Sub(server, main)
+                      Dim box = main.drawForm.drawBox
+                      server.Send("startDraw#ABC#bob~1~2~Haus")
+                      ' The canvas paints itself white once when it is first shown.
+                      WaitFor(Function() False, 1)
+                      server.Send("drawLineOut#ABC#100~40~200~40~Color [Green]~10")
+                      WaitFor(Function() PixelAt(box, 150, 40) = Color.Green.ToArgb())
+                      Dim press = Message.Create(main.drawForm.Handle, &H210, New IntPtr(&H201), IntPtr.Zero)
+                      GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main.drawForm, {press})
+                      WaitFor(Function() False, 0.5)
                       Assert.Equal(Color.Green.ToArgb(), PixelAt(box, 150, 40))
                   End Sub)
     End Sub
