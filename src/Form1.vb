@@ -95,6 +95,7 @@ Public Class Form1
 
     Private Sub penSizeTrackBar_Scroll(sender As Object, e As EventArgs) Handles penSizeTrackBar.Scroll
         drawPen.Width = penSizeTrackBar.Value * 2
+        If eraseButton.FlatAppearance.BorderSize = 1 Then drawPen.Width *= 2
     End Sub
 
     Public Sub playerLabel_Click(sender As Object, e As EventArgs) Handles playerLabel.MouseClick, playerPanel.MouseClick
@@ -110,17 +111,17 @@ Public Class Form1
 #Region "Worker/RunWorkerCompleted"
     Public Sub receiver_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles receiver.DoWork
         Try
-            ' Runs on the worker thread. A Nothing result becomes "" so that Split below does not
-            ' fail.
+            ' Runs on the worker thread. A Nothing result is the end of the stream: the server has
+            ' closed the connection, and it is lost as when the stream breaks.
             Message = connection.Reader.ReadLine()
-            If Message = Nothing Then Message = ""
+            If Message Is Nothing Then Message = "" : Throw New IOException("Der Server hat die Verbindung geschlossen.")
         Catch nullString As NullReferenceException
         Catch ioEx As IOException
             ' A broken stream ends the whole program rather than retrying.
             MsgBox("Die Verbindung zum Server wurde verloren!" & vbCrLf & "Programm wird geschlossen...", Title:="Beende" & vbCrLf & ioEx.ToString)
             Application.Exit()
         Catch ex As Exception
-            errorLabel.Text = ex.ToString
+            Invoke(Sub() errorLabel.Text = ex.ToString)
         End Try
     End Sub
 

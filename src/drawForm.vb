@@ -43,7 +43,9 @@ Public Class drawForm
         If lastPos = New Point Then lastPos = pos
         draw.DrawLine(Form1.drawPen, pos, lastPos)
         ' The filled circle rounds the joints between segments.
-        draw.FillEllipse(New SolidBrush(Form1.drawPen.Color), pos.X - Form1.drawPen.Width / 2, pos.Y - Form1.drawPen.Width / 2, Form1.drawPen.Width, Form1.drawPen.Width)
+        Using brush As New SolidBrush(Form1.drawPen.Color)
+            draw.FillEllipse(brush, pos.X - Form1.drawPen.Width / 2, pos.Y - Form1.drawPen.Width / 2, Form1.drawPen.Width, Form1.drawPen.Width)
+        End Using
         Form1.connection.send("drawLineIn", New String() {pos.X.ToString, pos.Y.ToString, lastPos.X.ToString, lastPos.Y.ToString, Form1.drawPen.Color.ToString, Form1.drawPen.Width.ToString})
         lastPos = pos
     End Sub
@@ -54,10 +56,11 @@ Public Class drawForm
             ' text, width.
             Dim feldInhalte = Form1.feld(2).Split("~"c)
             ' Strips the "Color [...]" wrapper that Color.ToString adds, leaving the name.
-            Dim tempDrawPen = New Pen(Color.FromName(feldInhalte(4).Replace("Color [", "").Replace("]", "")), CInt(feldInhalte(5)))
+            Using tempDrawPen = New Pen(Color.FromName(feldInhalte(4).Replace("Color [", "").Replace("]", "")), CInt(feldInhalte(5))), brush As New SolidBrush(tempDrawPen.Color)
 
-            draw.DrawLine(tempDrawPen, CInt(feldInhalte(0)), CInt(feldInhalte(1)), CInt(feldInhalte(2)), CInt(feldInhalte(3)))
-            draw.FillEllipse(New SolidBrush(tempDrawPen.Color), CInt(feldInhalte(0)) - tempDrawPen.Width / 2, CInt(feldInhalte(1)) - tempDrawPen.Width / 2, tempDrawPen.Width, tempDrawPen.Width)
+                draw.DrawLine(tempDrawPen, CInt(feldInhalte(0)), CInt(feldInhalte(1)), CInt(feldInhalte(2)), CInt(feldInhalte(3)))
+                draw.FillEllipse(brush, CInt(feldInhalte(0)) - tempDrawPen.Width / 2, CInt(feldInhalte(1)) - tempDrawPen.Width / 2, tempDrawPen.Width, tempDrawPen.Width)
+            End Using
         End With
     End Sub
 

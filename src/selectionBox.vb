@@ -24,10 +24,11 @@ Public Class selectionBox
         count = endVal - startVal
         For i = startVal To endVal Step +1
 
-            labelList.Add(lbl)
+            labelList.Add(New Label)
 
-            With labelList(CInt(i))
+            With labelList(CInt(i - startVal))
 
+                AddHandler .Click, AddressOf selection_MouseClick
                 .BackColor = Color.Beige
                 .Name = "Label" & i
                 .AutoSize = False
@@ -36,17 +37,17 @@ Public Class selectionBox
                 .TextAlign = ContentAlignment.MiddleCenter
                 .Text = i
                 .Visible = False
-                ' Only the values value-1, value and value+1 are shown, each 40 px apart, measured
-                ' from the row of value.
+                ' Only the values value-1, value and value+1 are shown, each 40 px apart, from the
+                ' top row of value-1.
                 If i >= value - 1 Then
                     If Not i >= value + 2 Then
-                        .Location = New Point(0, (i - value) * 40)
+                        .Location = New Point(0, (i - value + 1) * 40)
                         .Visible = True
                     End If
 
                 End If
             End With
-            Me.Controls.Add(labelList(i))
+            Me.Controls.Add(labelList(i - startVal))
 
         Next
 

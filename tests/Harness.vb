@@ -139,14 +139,15 @@ Public Class UiCollection
     Implements ICollectionFixture(Of UiRun)
 End Class
 
-' After the last test, the stream of every connection ends, and the UI thread no longer runs
-' what the receivers post; so none is still reading when Mono ends the run.
+' After the last test, every connection gets an empty line, and the UI thread no longer runs
+' what the receivers post; so none is still reading when Mono ends the run. (At the end of its
+' stream, a receiver would show the lost connection in a box that Mono can't end.)
 Public Class UiRun
     Implements IDisposable
 
     Sub Dispose() Implements IDisposable.Dispose
         For Each client In FakeServer.accepted
-            client.Client.Shutdown(SocketShutdown.Send)
+            client.Client.Send({CByte(10)})
         Next
     End Sub
 End Class
@@ -155,7 +156,7 @@ Class FakeServer
     Implements IDisposable
 
     ' Connections stay open until the run ends: a client's receiver that reached the end of its
-    ' stream would read again at once, over and over.
+    ' stream would show that the connection was lost and end the program.
     Public Shared ReadOnly accepted As New List(Of TcpClient)
 
     Private ReadOnly listener As New TcpListener(IPAddress.Loopback, 35799)

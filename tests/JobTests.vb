@@ -123,6 +123,11 @@ Public Class JobTests
                       WaitFor(Function() start.anzahlRundenComboBox.SelectedItem IsNot Nothing)
                       Assert.Equal({"2", "3", "4", "5", "6", "7", "8", "9", "10"}, start.anzahlRundenComboBox.Items.Cast(Of String))
                       Assert.Equal({"50", "60", "70", "80", "90", "100", "120"}, start.zeitRundenComboBox.Items.Cast(Of String))
+                      ' The selectionBox of 0 to 9 holds a label per value and shows 4, 5 and 6 in its rows.
+                      Dim rows = start.Controls.OfType(Of selectionBox).Single().Controls.Cast(Of Label)
+                      Assert.Equal(10, rows.Count)
+                      Assert.Equal({"4 0", "5 40", "6 80"}, rows.Where(Function(l) l.Visible).Select(Function(l) l.Text & " " & l.Top))
+                      Assert.Equal(9, New selectionBox("5", 1, 9, Point.Empty).Controls.Count)
                       start.startButton.PerformClick()
                       Assert.Equal("startGame#5~80~", server.ReadLine())
                       Assert.False(start.startButton.Enabled)
@@ -179,13 +184,13 @@ Public Class JobTests
                       Assert.Equal(1, main.Button4.FlatAppearance.BorderSize)
                       Assert.Equal(Color.Red, main.Button4.FlatAppearance.BorderColor)
                       Assert.Equal(0, main.Button3.FlatAppearance.BorderSize)
-                      main.eraseButton.PerformClick()
-                      Assert.Equal(main.drawForm.drawBox.BackColor, main.drawPen.Color)
-                      Assert.Equal(12, main.drawPen.Width)
-                      Assert.Equal(0, main.Button4.FlatAppearance.BorderSize)
                       main.penSizeTrackBar.Value = 5
                       Fire(main.penSizeTrackBar, "Scroll", EventArgs.Empty)
                       Assert.Equal(10, main.drawPen.Width)
+                      main.eraseButton.PerformClick()
+                      Assert.Equal(main.drawForm.drawBox.BackColor, main.drawPen.Color)
+                      Assert.Equal(20, main.drawPen.Width)
+                      Assert.Equal(0, main.Button4.FlatAppearance.BorderSize)
                   End Sub)
     End Sub
 

@@ -103,6 +103,24 @@ Public Class RuleTests
                   End Sub)
     End Sub
 
+    ' When the server closes the connection, the player is told so and the program ends.
+    <Fact>
+    Sub ServerClosingTheConnectionEndsTheProgram()
+        RunInRoom("anna", Nothing,
+                  Sub(server, main)
+                      ' The program has ended before its receiver would read again; here that read is kept off.
+                      main.receiver = Nothing
+                      Dim connection = FakeServer.accepted.Last()
+                      FakeServer.accepted.Remove(connection)
+                      Dim message = MessageShownBy(Sub()
+                                                       connection.Client.Shutdown(Net.Sockets.SocketShutdown.Send)
+                                                       WaitFor(Function() Application.OpenForms.Count = 0)
+                                                   End Sub)
+                      Assert.Equal("Die Verbindung zum Server wurde verloren!" & vbCrLf & "Programm wird geschlossen...", message)
+                      Assert.Equal(0, Application.OpenForms.Count)
+                  End Sub)
+    End Sub
+
     ' A line without "#" is dropped, and the next one is still read.
     <Fact>
     Sub LineWithoutHashIsDropped()
