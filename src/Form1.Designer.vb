@@ -36,7 +36,7 @@ Partial Class Form1
         Me.testLabel = New System.Windows.Forms.Label()
         Me.eraseButton = New System.Windows.Forms.Button()
         Me.penSizeTrackBar = New System.Windows.Forms.TrackBar()
-        Me.fontSizeLabel = New System.Windows.Forms.Label()
+        Me.penSizeLabel = New System.Windows.Forms.Label()
         Me.Button15 = New System.Windows.Forms.Button()
         Me.Button16 = New System.Windows.Forms.Button()
         Me.Button17 = New System.Windows.Forms.Button()
@@ -168,7 +168,7 @@ Partial Class Form1
         Me.colorPanel.Controls.Add(Me.testLabel)
         Me.colorPanel.Controls.Add(Me.eraseButton)
         Me.colorPanel.Controls.Add(Me.penSizeTrackBar)
-        Me.colorPanel.Controls.Add(Me.fontSizeLabel)
+        Me.colorPanel.Controls.Add(Me.penSizeLabel)
         Me.colorPanel.Controls.Add(Me.Button15)
         Me.colorPanel.Controls.Add(Me.Button16)
         Me.colorPanel.Controls.Add(Me.Button17)
@@ -254,14 +254,14 @@ Partial Class Form1
         Me.penSizeTrackBar.TabIndex = 23
         Me.penSizeTrackBar.Value = 3
         '
-        'fontSizeLabel
+        'penSizeLabel
         '
-        Me.fontSizeLabel.AutoSize = True
-        Me.fontSizeLabel.Location = New System.Drawing.Point(596, 10)
-        Me.fontSizeLabel.Name = "fontSizeLabel"
-        Me.fontSizeLabel.Size = New System.Drawing.Size(52, 13)
-        Me.fontSizeLabel.TabIndex = 22
-        Me.fontSizeLabel.Text = "Stiftgröße"
+        Me.penSizeLabel.AutoSize = True
+        Me.penSizeLabel.Location = New System.Drawing.Point(596, 10)
+        Me.penSizeLabel.Name = "penSizeLabel"
+        Me.penSizeLabel.Size = New System.Drawing.Size(52, 13)
+        Me.penSizeLabel.TabIndex = 22
+        Me.penSizeLabel.Text = "Stiftgröße"
         '
         'Button15
         '
@@ -668,7 +668,7 @@ Partial Class Form1
     Friend WithEvents Button17 As Button
     Friend WithEvents Button18 As Button
     Friend WithEvents penSizeTrackBar As TrackBar
-    Friend WithEvents fontSizeLabel As Label
+    Friend WithEvents penSizeLabel As Label
     Friend WithEvents eraseButton As Button
     Friend WithEvents playerLabel As Label
     Friend WithEvents playerPanel As Panel

@@ -6,7 +6,7 @@ Public Class TCP
     Public Reader
     Public sock As New TcpClient
     Private Const port As Integer = 35799
-    Dim I = "#"
+    Dim separator = "#"
 
     Public Sub connect()
         Try
@@ -43,7 +43,7 @@ Public Class TCP
             Dim Line
             ' Wire format is method, "#", then each field followed by "~", so send("startGame",
             ' {"5", "80"}) writes "startGame#5~80~" and a newline.
-            Line = methode & I & msgAsString
+            Line = methode & separator & msgAsString
             Writer.Write(Line & Writer.Newline)
             ' StreamWriter buffers output, so without Flush the command may not reach the server
             ' yet.

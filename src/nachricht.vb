@@ -6,7 +6,6 @@ Public Class nachricht
     Public msg As String
     Public guesser As String
     Public col As Color
-    Dim tt As New ToolTip
 
     ''' <summary>
     ''' Older messages move up by one message height, and the new one goes at the bottom of the
@@ -32,7 +31,7 @@ Public Class nachricht
         ToolTip1.SetToolTip(Me, My.Computer.Clock.LocalTime.ToShortTimeString)
     End Sub
 
-    Private Sub nachricht_MouseClick(sender As Object, e As EventArgs) Handles benutzernameLabel.MouseHover, nachrichtLabel.MouseHover, MyBase.MouseHover
+    Private Sub nachricht_MouseHover(sender As Object, e As EventArgs) Handles benutzernameLabel.MouseHover, nachrichtLabel.MouseHover, MyBase.MouseHover
         ' The labels cover the message, so hovering over them shows its time as well.
         ToolTip1.SetToolTip(sender, ToolTip1.GetToolTip(Me))
     End Sub
