@@ -1,4 +1,3 @@
-Imports System.Drawing.Drawing2D
 Imports System.IO
 
 
@@ -32,11 +31,11 @@ Public Class Form1
         Me.colorButton_Click(Me.Button3, New EventArgs)
         receiver.WorkerSupportsCancellation = True
         receiver.RunWorkerAsync()
-        Me.Visible = 0
+        Me.Visible = False
 
         'Startscreen
         If Not roomCreated Then
-            startForm.startButton.Enabled = 0
+            startForm.startButton.Enabled = False
 
         Else
             Me.startForm.Controls.Add(New selectionBox("5", 0, 9, New Point(505, 467)))

@@ -87,7 +87,7 @@ Public Class LoginForm
 
     Private Sub usernameTextBox_KeyPress(sender As Object, e As KeyPressEventArgs) Handles usernameTextBox.KeyPress
 
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = Chr(Keys.Enter) Then
 
             e.Handled = True
 
@@ -108,7 +108,7 @@ Public Class LoginForm
 
     Private Sub roomTextBox_KeyPress(sender As Object, e As KeyPressEventArgs) Handles roomTextBox.KeyPress
 
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = Chr(Keys.Enter) Then
 
             e.Handled = True
 
@@ -127,7 +127,7 @@ Public Class LoginForm
 
     Private Sub createRoomRadioButton_KeyPress(sender As Object, e As KeyPressEventArgs) Handles createRoomRadioButton.KeyPress
 
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = Chr(Keys.Enter) Then
 
             ' Only the create button submits on Enter; the join button has no such handler.
             okButton_Click(New Object, New EventArgs)

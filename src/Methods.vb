@@ -88,7 +88,7 @@ Module Methods
             Else
 
                 Dim str As String = ""
-                For i = 0 To count - 1 Step +1
+                For i = 0 To count - 1
                     str &= "_ "
                 Next
                 .solutionLabel.Text = str

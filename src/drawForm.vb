@@ -36,7 +36,7 @@ Public Class drawForm
     End Sub
 
     Private Sub drawTimer_Tick(sender As Object, e As EventArgs) Handles drawTimer.Tick
-        Dim pos As New Point(drawBox.PointToClient(MousePosition))
+        Dim pos As Point = drawBox.PointToClient(MousePosition)
 
         ' The empty point means "no previous position", so the first tick of a stroke draws only a
         ' dot.

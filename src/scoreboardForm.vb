@@ -1,5 +1,3 @@
-Imports System.Windows.Forms.VisualStyles.VisualStyleElement
-
 Public Class scoreboardForm
     Private Sub closeScoreboard_Click(sender As Object, e As EventArgs) Handles closeScoreboard.Click 'StartForm (nach einer Runde)
         ' Removing the scoreboard from Form1's controls hides it but does not dispose it.

@@ -22,17 +22,17 @@ Public Class selectionBox
         startVal = sVal
         endVal = eVal
         count = endVal - startVal
-        For i = startVal To endVal Step +1
+        For i = startVal To endVal
 
             labelList.Add(New Label)
 
-            With labelList(CInt(i - startVal))
+            With labelList(i - startVal)
 
-                AddHandler .Click, AddressOf selection_MouseClick
+                AddHandler .Click, AddressOf selection_Click
                 .BackColor = Color.Beige
                 .Name = "Label" & i
                 .AutoSize = False
-                .Size = New Point(70, 40)
+                .Size = New Size(70, 40)
                 .FlatStyle = FlatStyle.Flat
                 .TextAlign = ContentAlignment.MiddleCenter
                 .Text = i
@@ -53,7 +53,7 @@ Public Class selectionBox
 
     End Sub
 
-    Private Sub selection_MouseClick(sender As Object, e As EventArgs) Handles lbl.Click
+    Private Sub selection_Click(sender As Object, e As EventArgs) Handles lbl.Click
         MsgBox(sender.name)
     End Sub
 

@@ -1,4 +1,3 @@
-Imports System.Windows.Forms
 Public Class startForm
     Private Sub startButton_Click(sender As Object, e As EventArgs) Handles startButton.Click
         ' Disabled so repeated clicks cannot send startGame twice.
