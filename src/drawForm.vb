@@ -16,10 +16,11 @@ Public Class drawForm
         draw = drawBox.CreateGraphics
     End Sub
 
-    ' Under Mono, a press on the canvas reaches this hosted form as WM_PARENTNOTIFY, and the form
-    ' answers it by repainting itself, which wiped the strokes drawn so far; so it stops here.
+    ' Under Mono, a press on the canvas reaches this hosted form as WM_PARENTNOTIFY, or, while the
+    ' canvas is disabled for a guesser, as WM_LBUTTONDOWN; the form answers either by repainting
+    ' itself, which wiped the strokes drawn so far; so both stop here.
     Protected Overrides Sub WndProc(ByRef m As Message)
-        If m.Msg = &H210 AndAlso (m.WParam.ToInt32 And &HFFFF) = &H201 Then Return
+        If m.Msg = &H201 OrElse m.Msg = &H210 AndAlso (m.WParam.ToInt32 And &HFFFF) = &H201 Then Return
         MyBase.WndProc(m)
     End Sub
 

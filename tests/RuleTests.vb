@@ -85,7 +85,8 @@ Public Class RuleTests
                   End Sub)
     End Sub
 
-    ' Under Mono a press on the canvas reaches drawForm as WM_PARENTNOTIFY; the strokes stay.
+    ' Under Mono a press on the canvas reaches drawForm as WM_PARENTNOTIFY, or as WM_LBUTTONDOWN
+    ' while the canvas is disabled; the strokes stay.
     <Fact>
     Sub StrokesStayThroughAPressOnTheCanvas()
         RunInRoom("anna", Nothing,
@@ -96,10 +97,13 @@ Public Class RuleTests
                       WaitFor(Function() False, 1)
                       server.Send("drawLineOut#ABC#100~40~200~40~Color [Green]~10")
                       WaitFor(Function() PixelAt(box, 150, 40) = Color.Green.ToArgb())
-                      Dim press = Message.Create(main.drawForm.Handle, &H210, New IntPtr(&H201), IntPtr.Zero)
-                      GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main.drawForm, {press})
-                      WaitFor(Function() False, 0.5)
-                      Assert.Equal(Color.Green.ToArgb(), PixelAt(box, 150, 40))
+                      ' The drawer's press comes as WM_PARENTNOTIFY; a guesser's, on the disabled canvas, as WM_LBUTTONDOWN.
+                      For Each press In {Message.Create(main.drawForm.Handle, &H210, New IntPtr(&H201), IntPtr.Zero),
+                                         Message.Create(main.drawForm.Handle, &H201, New IntPtr(1), New IntPtr(40 << 16 Or 150))}
+                          GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main.drawForm, {press})
+                          WaitFor(Function() False, 0.5)
+                          Assert.Equal(Color.Green.ToArgb(), PixelAt(box, 150, 40))
+                      Next
                   End Sub)
     End Sub
 
